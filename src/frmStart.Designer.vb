@@ -78,8 +78,6 @@ Partial Class frmStart
         Me.cbxUsunPolskieZnaki.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cbxUsunPolskieZnaki.AutoSize = True
         Me.cbxUsunPolskieZnaki.BackColor = System.Drawing.Color.Transparent
-        Me.cbxUsunPolskieZnaki.Checked = True
-        Me.cbxUsunPolskieZnaki.CheckState = System.Windows.Forms.CheckState.Checked
         Me.cbxUsunPolskieZnaki.Location = New System.Drawing.Point(481, 270)
         Me.cbxUsunPolskieZnaki.Name = "cbxUsunPolskieZnaki"
         Me.cbxUsunPolskieZnaki.Size = New System.Drawing.Size(115, 17)

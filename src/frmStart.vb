@@ -28,9 +28,13 @@ Public Class frmStart
         Next
 
         'Określenie rozszerzenia i katalogu źródłowego
+        ' DataSource raises SelectedIndexChanged, which writes "*" into the setting, so the saved
+        ' extension is read before it.
+        Dim sExpSource As String = My.Settings.ExpSource
         Me.cbxExpSource.DataSource = aExpSource
-        Me.cbxExpSource.SelectedItem = My.Settings.ExpSource
+        Me.cbxExpSource.SelectedItem = sExpSource
         Me.tbxPathSource.Text = My.Settings.PathSource
+        Me.cbxUsunPolskieZnaki.Checked = My.Settings.UsunPolskieZnaki
 
         'Ustawienie fokusu
         Me.dgvPliki.Focus()
@@ -209,7 +213,13 @@ Public Class frmStart
             Dim fileName As String = My.Settings.PathSource & "\" & rowBindingingSource.Item("NazwaOld").ToString()
 
             If System.IO.File.Exists(fileName) Then
-                System.Diagnostics.Process.Start(fileName)
+                ' Mono's shell execute does not hand a document on to the desktop's opener, so on
+                ' Linux xdg-open gets the file's full path itself.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    System.Diagnostics.Process.Start("xdg-open", """" & New System.IO.FileInfo(fileName).FullName & """")
+                Else
+                    System.Diagnostics.Process.Start(fileName)
+                End If
             End If
 
         Else
@@ -405,8 +415,8 @@ Public Class frmStart
 
     ''' <summary>
     ''' Upper-cases the first character and each character after a space, lower-cases the rest and
-    ''' drops the spaces. A space before "." is dropped with no upper-casing, so "ala ma kota .JPG"
-    ''' gives "AlaMaKota.jpg".
+    ''' drops the spaces. A space before "." or at the end is dropped with no upper-casing, so
+    ''' "ala ma kota .JPG" gives "AlaMaKota.jpg".
     ''' </summary>
     Private Function NotacjaPascalowa(ByVal sTxt As String) As String
 
@@ -422,7 +432,7 @@ Public Class frmStart
 
             If cTxtChar(i).ToString = " " Then
 
-                If Not cTxtChar(i + 1) = "." Then
+                If i < iRozmiarTablicy AndAlso Not cTxtChar(i + 1) = "." Then
                     sTxtWynikowy = sTxtWynikowy + cTxtChar(i + 1).ToString.ToUpper
                     ' Changing the loop variable skips the character just appended.
                     i = i + 1
