@@ -209,8 +209,10 @@ Public Class frmStart
         If Me.BindingContext(bsPliki).Count > 0 Then
 
             Dim rowBindingingSource As DataRowView = CType(Me.BindingContext(bsPliki).Current, System.Data.DataRowView)
-            ' The file is looked up by NazwaOld, the name it had when the list was loaded.
+            ' The file is looked up by NazwaOld, the name it had when the list was loaded, and by
+            ' NazwaNew once the rename has been saved.
             Dim fileName As String = My.Settings.PathSource & "\" & rowBindingingSource.Item("NazwaOld").ToString()
+            If Not System.IO.File.Exists(fileName) Then fileName = My.Settings.PathSource & "\" & rowBindingingSource.Item("NazwaNew").ToString()
 
             If System.IO.File.Exists(fileName) Then
                 ' Mono's shell execute does not hand a document on to the desktop's opener, so on

@@ -160,18 +160,29 @@ Public Class frmStartTest
         Process.Start("chmod", "+x " & sBin & "/xdg-open").WaitForExit()
         Environment.SetEnvironmentVariable("PATH", sBin & ":" & Environment.GetEnvironmentVariable("PATH"))
 
+        Dim sOtwarte As String = Path.Combine(sBin, "otwarte")
+        Dim Otwarte = Function() As String
+                          File.Delete(sOtwarte)
+                          frm.dgvPliki.ContextMenuStrip.Items("tsmiOtworzcmsMenu").PerformClick()
+                          For i As Integer = 1 To 50
+                              If File.Exists(sOtwarte) Then Exit For
+                              Threading.Thread.Sleep(100)
+                          Next
+                          Return File.ReadAllText(sOtwarte)
+                      End Function
+
         Ustawienia.ExpSource = "txt"
-        Otworz("a.jpg")
+        Otworz("a b.jpg")
         frm.dgvPliki.ContextMenuStrip.Items("tsmiOtworzcmsMenu").PerformClick()
         Assert.Contains("Brak plików", lOkna.Single)
 
         frm.cbxExpSource.SelectedItem = "*"
-        frm.dgvPliki.ContextMenuStrip.Items("tsmiOtworzcmsMenu").PerformClick()
-        For i As Integer = 1 To 50
-            If File.Exists(Path.Combine(sBin, "otwarte")) Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal(Path.Combine(sKatalog, "a.jpg"), File.ReadAllText(Path.Combine(sBin, "otwarte")))
+        Assert.Equal(Path.Combine(sKatalog, "a b.jpg"), Otwarte())
+
+        ' Po zapisaniu zmiany plik jest otwierany pod nową nazwą.
+        frm.rbnOddzielaniePodkresleniem.Checked = True
+        frm.btnZapiszZmiany.PerformClick()
+        Assert.Equal(Path.Combine(sKatalog, "a_b.jpg"), Otwarte())
     End Sub
 
     <Fact>
