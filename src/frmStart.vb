@@ -9,7 +9,7 @@ Public Class frmStart
                                       "txt", "xml", "wav", "vob", "zip"}
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStart_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Must precede the binding so only the three designer columns appear, bound by
         ' DataPropertyName.
@@ -208,11 +208,11 @@ Public Class frmStart
 
         If Me.BindingContext(bsPliki).Count > 0 Then
 
-            Dim rowBindingingSource As DataRowView = CType(Me.BindingContext(bsPliki).Current, System.Data.DataRowView)
+            Dim rowBindingSource As DataRowView = CType(Me.BindingContext(bsPliki).Current, System.Data.DataRowView)
             ' The file is looked up by NazwaOld, the name it had when the list was loaded, and by
             ' NazwaNew once the rename has been saved.
-            Dim fileName As String = My.Settings.PathSource & "\" & rowBindingingSource.Item("NazwaOld").ToString()
-            If Not System.IO.File.Exists(fileName) Then fileName = My.Settings.PathSource & "\" & rowBindingingSource.Item("NazwaNew").ToString()
+            Dim fileName As String = My.Settings.PathSource & "\" & rowBindingSource.Item("NazwaOld").ToString()
+            If Not System.IO.File.Exists(fileName) Then fileName = My.Settings.PathSource & "\" & rowBindingSource.Item("NazwaNew").ToString()
 
             If System.IO.File.Exists(fileName) Then
                 ' Mono's shell execute does not hand a document on to the desktop's opener, so on
