@@ -72,19 +72,17 @@ Public Class frmStart
         ' "*.htm" lists .html files too.
         Dim Files As IO.FileInfo() = DirInfo.GetFiles("*." + My.Settings.ExpSource)
         Dim File As IO.FileInfo
-        Dim sNazwa As String
         Dim newRow As DataRow
 
         For Each File In Files
 
-            sNazwa = File.Name.ToString
             newRow = dtPliki.NewRow
 
             newRow.BeginEdit()
-            newRow.Item("NazwaNew") = File.Name.ToString
+            newRow.Item("NazwaNew") = File.Name
             newRow.Item("Wybor") = 1
-            newRow.Item("NazwaOld") = File.Name.ToString
-            newRow.Item("ExpOld") = File.Extension.ToString
+            newRow.Item("NazwaOld") = File.Name
+            newRow.Item("ExpOld") = File.Extension
             newRow.EndEdit()
 
             Try
@@ -426,7 +424,7 @@ Public Class frmStart
         Dim cTxtChar() As Char
         Dim iRozmiarTablicy As Integer
 
-        cTxtChar = sTxt.ToString.ToCharArray
+        cTxtChar = sTxt.ToCharArray
         iRozmiarTablicy = cTxtChar.Length - 1
 
         Dim i As Integer
