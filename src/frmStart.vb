@@ -498,25 +498,25 @@ Public Class frmStart
         ' names already proposed; it takes effect at the next choice of a notation.
         If My.Settings.UsunPolskieZnaki Then
 
-            sTxtWyjsciowy = sTxt.Replace(Chr(Asc("Ą")), "A"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ć")), "C"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ę")), "E"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ł")), "L"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ń")), "N"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ó")), "O"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ś")), "S"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ż")), "Z"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("Ź")), "Z"c)
+            sTxtWyjsciowy = sTxt.Replace("Ą"c, "A"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ć"c, "C"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ę"c, "E"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ł"c, "L"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ń"c, "N"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ó"c, "O"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ś"c, "S"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ż"c, "Z"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("Ź"c, "Z"c)
 
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ą")), "a"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ć")), "c"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ę")), "e"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ł")), "l"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ń")), "n"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ó")), "o"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ś")), "s"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ż")), "z"c)
-            sTxtWyjsciowy = sTxtWyjsciowy.Replace(Chr(Asc("ź")), "z"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ą"c, "a"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ć"c, "c"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ę"c, "e"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ł"c, "l"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ń"c, "n"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ó"c, "o"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ś"c, "s"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ż"c, "z"c)
+            sTxtWyjsciowy = sTxtWyjsciowy.Replace("ź"c, "z"c)
         End If
 
         UsunPolskieZnaki = sTxtWyjsciowy
