@@ -11,7 +11,7 @@ Namespace My
         
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings), MySettings)
         
-#Region "Funkcjonalno My.Settings Auto-Save"
+#Region "Funkcjonalność My.Settings Auto-Save"
 #If _MyType = "WindowsForms" Then
     Private Shared addedHandler As Boolean
 
